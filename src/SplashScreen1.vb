@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports System.Threading
 
 ''' <summary>
-''' The whole sequence runs inside Load on the UI thread and blocks for about 5.7 seconds: 9×40 ms
+''' The whole sequence runs inside Shown on the UI thread and blocks for about 5.7 seconds: 9×40 ms
 ''' in, 100×50 ms hold, 9×40 ms out.
 ''' </summary>
 Public NotInheritable Class SplashScreen1
@@ -11,9 +11,9 @@ Public NotInheritable Class SplashScreen1
 
     'Custom Splash Screen with Fade In and Fade Out Effects
 
-    'On Form Load
+    'On Form Shown
 
-    Private Sub SplashScreen1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub SplashScreen1_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
 
         ' The hold loop runs 1000 down to 10 in steps of 10, which is 100 passes of 50 ms.
         Dim z As Integer = 0
@@ -49,7 +49,7 @@ Public NotInheritable Class SplashScreen1
             'Set Form Opacity from 90% to 10%
             '=========================================================
             Me.Opacity = j / 100
-            ' Load blocks the message loop, so without Refresh the opacity change would not paint.
+            ' Shown blocks the message loop, so without Refresh the opacity change would not paint.
             Me.Refresh()
 
             'Splash Screen Sleep

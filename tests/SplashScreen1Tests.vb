@@ -8,8 +8,11 @@ Public Class SplashScreen1Tests
     <Fact>
     Public Sub ShownSplashFadesOutShowsMainWindowAndCloses()
         Dim splash As New SplashScreen1()
+        Dim wasVisible As Boolean = False
+        AddHandler splash.VisibleChanged, Sub() wasVisible = wasVisible OrElse splash.Visible
         splash.Show()
 
+        Assert.True(wasVisible)
         Assert.True(splash.IsDisposed)
         Assert.Equal(0.1, splash.Opacity, 2)
         Dim main As main_window = Application.OpenForms.OfType(Of main_window)().Single()
