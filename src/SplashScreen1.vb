@@ -15,9 +15,6 @@ Public NotInheritable Class SplashScreen1
 
     Private Sub SplashScreen1_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
 
-        ' The hold loop runs 1000 down to 10 in steps of 10, which is 100 passes of 50 ms.
-        Dim z As Integer = 0
-
         'Fade in from 10% to 90% Opacity
         '========================================================
         For i As Integer = 10 To 90 Step 10
@@ -38,7 +35,8 @@ Public NotInheritable Class SplashScreen1
         'Count z down from 1000 by 10
         '===============================
 
-        For z = 1000 To 10 Step -10
+        ' The hold loop runs 1000 down to 10 in steps of 10, which is 100 passes of 50 ms.
+        For z As Integer = 1000 To 10 Step -10
             'Showing the Splash Screen
             '=================================================
             System.Threading.Thread.Sleep(50)
